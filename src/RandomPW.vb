@@ -22,8 +22,8 @@ Public Class RandomPW
         Dim code As String
         Dim anzahl As Integer = 1
         symbolsNumbers = "1234567890" ' Benötigte Zeichen hier eintragen
-        symbols = "abcdefghijklmnopqrstuvwxyzyz" ' später darf nicht vom Ende zurückgezählt werden
-        symbolsBig = "ABCDEFGHIJKLMNOPQRSTUVWXYZYZ" ' Groß
+        symbols = "abcdefghijklmnopqrstuvwxyz" ' später darf nicht vom Ende zurückgezählt werden
+        symbolsBig = "ABCDEFGHIJKLMNOPQRSTUVWXYZ" ' Groß
         symbolsSpecial = "üöä+*~'#-_.:,;@€µ\}][{²³!§$?ß="
         Dim SymbolsHex = "01"
 
@@ -71,7 +71,7 @@ Public Class RandomPW
     End Function
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        Clipboard.SetText(TextBox1.Text)
+        If TextBox1.TextLength > 0 Then Clipboard.SetText(TextBox1.Text)
     End Sub
 
     Private Sub RandomPW_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

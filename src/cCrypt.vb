@@ -13,7 +13,7 @@ Public Class cCrypt
         Dim Key As Rfc2898DeriveBytes = New Rfc2898DeriveBytes(Password, Salt)
         Dim AES As AesManaged = New AesManaged()
 
-        AES.KeySize = 256
+        AES.KeySize = AESKeySize
         AES.BlockSize = 128
         AES.Key() = key.GetBytes(AES.KeySize \ 8)
         AES.IV() = key.GetBytes(AES.BlockSize \ 8)
@@ -38,7 +38,7 @@ Public Class cCrypt
         Dim key As Rfc2898DeriveBytes = New Rfc2898DeriveBytes(Password, Salt)
         Dim AES As AesManaged = New AesManaged()
 
-        AES.KeySize = 256
+        AES.KeySize = AESKeySize
         AES.BlockSize = 128
         AES.Key() = key.GetBytes(AES.KeySize \ 8)
         AES.IV() = key.GetBytes(AES.BlockSize \ 8)

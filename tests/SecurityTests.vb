@@ -118,6 +118,10 @@ Public Class SecurityTests
             Click(Window, "Button1")
             Assert.Equal("", Result.Text)
             Assert.Equal("", Find(Of Label)(Window, "Label1").Text)
+            ' Copying an empty password leaves the clipboard as it was.
+            Clipboard.SetText("kept")
+            Click(Window, "Button2")
+            Assert.Equal("kept", Clipboard.GetText())
 
             Find(Of TextBox)(Window, "TextBox2").Text = "8"
             For Each Name In {"CheckBox1", "CheckBox2", "CheckBox3", "CheckBox4"}
