@@ -25,7 +25,6 @@ Public Class RandomPW
         symbols = "abcdefghijklmnopqrstuvwxyz" ' später darf nicht vom Ende zurückgezählt werden
         symbolsBig = "ABCDEFGHIJKLMNOPQRSTUVWXYZ" ' Groß
         symbolsSpecial = "üöä+*~'#-_.:,;@€µ\}][{²³!§$?ß="
-        Dim SymbolsHex = "01"
 
         If CheckBox1.Checked = True Then
             all += symbolsNumbers
@@ -41,7 +40,7 @@ Public Class RandomPW
         End If
         MAX = Len(all) 'Bestimme max.Zeichenzahl durch HOT String
         'Anzahl der Zeichen
-        int32.TryParse(TextBox2.Text, anzahl)
+        Int32.TryParse(TextBox2.Text, anzahl)
         code = ""
         Using rng As New System.Security.Cryptography.RNGCryptoServiceProvider()
             ' A non-numeric length leaves anzahl at 0, so the loop does not run and the password
