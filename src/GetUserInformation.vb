@@ -12,10 +12,10 @@ Public Class GetUserInformation
     Private Function GetAdministrator() As Boolean
         ' DirectCast throws if the current principal is not a WindowsPrincipal; a null principal
         ' skips the check and returns False.
-        Dim Administrator As WindowsPrincipal = DirectCast(My.User.CurrentPrincipal, WindowsPrincipal)
+        Dim CurrentPrincipal As WindowsPrincipal = DirectCast(My.User.CurrentPrincipal, WindowsPrincipal)
 
-        If Administrator IsNot Nothing Then
-            Return Administrator.IsInRole(WindowsBuiltInRole.Administrator)
+        If CurrentPrincipal IsNot Nothing Then
+            Return CurrentPrincipal.IsInRole(WindowsBuiltInRole.Administrator)
         End If
 
     End Function
